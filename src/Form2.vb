@@ -58,7 +58,6 @@ Public Class Form2
         Try
             Dim query As ManagementObjectSearcher = New _
                    ManagementObjectSearcher("SELECT * FROM Win32_POTSModem")
-            Dim Convers As String
             Dim ooo As Object
             ' Each modem found overwrites the port and name, so the last one listed wins. With
             ' none, the defaults "COM" and "Porta COM" stay.
@@ -68,8 +67,7 @@ Public Class Form2
 
                 TextBox1.Text = CStr(info("AttachedTo"))
 
-                Convers = CStr(info("Name"))
-                Label2.Text = Convers
+                Label2.Text = CStr(info("Name"))
             Next
 
         Catch ex As Exception
