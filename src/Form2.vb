@@ -58,16 +58,13 @@ Public Class Form2
         Try
             Dim query As ManagementObjectSearcher = New _
                    ManagementObjectSearcher("SELECT * FROM Win32_POTSModem")
-            Dim ooo As Object
             ' Each modem found overwrites the port and name, so the last one listed wins. With
             ' none, the defaults "COM" and "Porta COM" stay.
-            For Each ooo In query.Get()
+            For Each modem As ManagementObject In query.Get()
 
-                Dim info As ManagementObject = CType(ooo, ManagementObject)
+                TextBox1.Text = CStr(modem("AttachedTo"))
 
-                TextBox1.Text = CStr(info("AttachedTo"))
-
-                Label2.Text = CStr(info("Name"))
+                Label2.Text = CStr(modem("Name"))
             Next
 
         Catch ex As Exception
